@@ -1,0 +1,118 @@
+Public Class frmMain
+
+    Private Sub cmdBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
+        ' The dialog result is ignored; on cancel the text box gets whatever SelectedPath already
+        ' held.
+        Browse.ShowDialog()
+        txtSavePath.Text = Browse.SelectedPath
+        txtBackupUsername.Focus()
+    End Sub
+
+    Private Sub cmdLocate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLocate.Click
+        Browse.ShowDialog()
+        txtRestorePath.Text = Browse.SelectedPath
+        txtRestoreUsername.Focus()
+    End Sub
+
+    Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
+        End
+    End Sub
+
+    Private Sub cmdAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAbout.Click
+        frmAbout.Show()
+    End Sub
+
+    Private Sub cmdBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBackup.Click
+        ' Any runtime error below jumps to ErrorMessage, so ErrDbg deletes the backup folder this
+        ' run created.
+        On Error GoTo ErrorMessage
+        Dim PartDesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Replace(My.Computer.Name, "")
+        If txtSavePath.Text = "" Then GoTo ErrorMessageDF
+        If txtBackupUsername.Text = "" Then GoTo ErrorUsername
+        ' Holds the desktop path length as a string, converted back to a number on the next line.
+        Dim DesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Length
+        ' Keeps only the first three characters of the desktop path, the drive root, e.g.
+        ' "C:\Documents and Settings\bob\Desktop" gives "C:\".
+        Dim LeftPart As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Remove(3, DesktopFolder - 3)
+        Dim Username As String = txtBackupUsername.Text
+        Dim CurrentUser As String = Environment.UserName
+
+        Dim EmoticonsFolder As String = LeftPart & "Documents and Settings\" & CurrentUser & _
+                                        "\Local Settings\Application Data\Microsoft\Messenger\" & _
+                                        Username & "\ObjectStore"
+        Dim SavePath As String = txtSavePath.Text & "\" & Username & " - backup"
+
+        MsgBox("The backup proccess will take some seconds, press OK and wait until finishes", MsgBoxStyle.Information, "Backing up...")
+        ' The folder is created before copying so ErrDbg has a folder to delete if the copy fails.
+        My.Computer.FileSystem.CreateDirectory(SavePath)
+        ' True overwrites files already in an earlier backup of the same name.
+        My.Computer.FileSystem.CopyDirectory(EmoticonsFolder, SavePath, True)
+        MsgBox("Your Personal Data has been backed up successfully", MsgBoxStyle.Information, "Success")
+        Exit Sub
+
+ErrorMessageDF:
+        MsgBox("Select the Backup Destination Folder", MsgBoxStyle.Exclamation, "Error")
+        Browse.ShowDialog()
+        txtSavePath.Text = Browse.SelectedPath
+        txtBackupUsername.Focus()
+        Exit Sub
+
+ErrorUsername:
+        MsgBox("Type your Windows Live Messenger ID (Username)", MsgBoxStyle.Exclamation, "Error")
+        txtBackupUsername.Focus()
+        If txtBackupUsername.Text = "" Then Exit Sub
+
+ErrorMessage:
+        ErrDbg()
+    End Sub
+
+    Private Sub cmdRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestore.Click
+        If txtRestorePath.Text = "" Then GoTo ErrorRestoreCase1
+        If txtRestoreUsername.Text = "" Then GoTo ErrorRestoreCase2
+        Dim DesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Length
+        Dim LeftPart As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Remove(3, DesktopFolder - 3)
+        Dim Username As String = txtRestoreUsername.Text
+        Dim CurrentUser As String = Environment.UserName
+
+        Dim EmoticonsFolder As String = LeftPart & "Documents and Settings\" & CurrentUser & _
+                                       "\Local Settings\Application Data\Microsoft\Messenger\" & _
+                                       Username & "\ObjectStore\"
+        ' The chosen folder's contents are copied straight into ObjectStore, so pick the "<user> -
+        ' backup" folder itself.
+        Dim SavePath As String = txtRestorePath.Text & "\"
+        MsgBox("The Restore proccess will take some seconds, press OK and wait until finishes", MsgBoxStyle.Information, "Backing up...")
+        ' There is no error handler here, so a missing folder raises instead of showing a message.
+        My.Computer.FileSystem.CopyDirectory(SavePath, EmoticonsFolder, True)
+        MsgBox("Your Personal Data has been Restored Successfully", MsgBoxStyle.Information, "Success")
+        Exit Sub
+
+ErrorRestoreCase1:
+        MsgBox("Locate the Restore Folder", MsgBoxStyle.Exclamation, "Error")
+        Browse.ShowDialog()
+        txtRestorePath.Text = Browse.SelectedPath
+        txtRestoreUsername.Focus()
+        Exit Sub
+
+ErrorRestoreCase2:
+        MsgBox("Type your Windows Live Messenger ID (Username)", MsgBoxStyle.Exclamation, "Error")
+        txtRestoreUsername.Focus()
+    End Sub
+
+    Private Sub llblBlog_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblBlog.LinkClicked
+        System.Diagnostics.Process.Start(llblBlog.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds the backup path from the text boxes, so it must match SavePath in cmdBackup_Click.
+    ''' </summary>
+    Public Sub ErrDbg()
+        MsgBox("No Data to Copy, check that you type your username correctly", MsgBoxStyle.Exclamation, "Error")
+        txtBackupUsername.Select()
+        txtBackupUsername.SelectAll()
+        Dim DeleteFolder As String = txtSavePath.Text & "\"
+        DeleteFolder = DeleteFolder & txtBackupUsername.Text & " - backup"
+        My.Computer.FileSystem.DeleteDirectory(DeleteFolder, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        Exit Sub
+    End Sub
+
+End Class
