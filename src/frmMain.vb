@@ -1,4 +1,5 @@
 Public Class frmMain
+    Private BackupFolderCreated As Boolean
 
     Private Sub cmdBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
         ' The dialog result is ignored; on cancel the text box gets whatever SelectedPath already
@@ -37,13 +38,14 @@ Public Class frmMain
         Dim Username As String = txtBackupUsername.Text
         Dim CurrentUser As String = Environment.UserName
 
-        Dim EmoticonsFolder As String = LeftPart & "Documents and Settings\" & CurrentUser & _
-                                        "\Local Settings\Application Data\Microsoft\Messenger\" & _
+        Dim EmoticonsFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & _
+                                        "\Microsoft\Messenger\" & _
                                         Username & "\ObjectStore"
         Dim SavePath As String = txtSavePath.Text & "\" & Username & " - backup"
 
         MsgBox("The backup proccess will take some seconds, press OK and wait until finishes", MsgBoxStyle.Information, "Backing up...")
         ' The folder is created before copying so ErrDbg has a folder to delete if the copy fails.
+        BackupFolderCreated = Not My.Computer.FileSystem.DirectoryExists(SavePath)
         My.Computer.FileSystem.CreateDirectory(SavePath)
         ' True overwrites files already in an earlier backup of the same name.
         My.Computer.FileSystem.CopyDirectory(EmoticonsFolder, SavePath, True)
@@ -67,6 +69,7 @@ ErrorMessage:
     End Sub
 
     Private Sub cmdRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestore.Click
+        On Error GoTo ErrorRestore
         If txtRestorePath.Text = "" Then GoTo ErrorRestoreCase1
         If txtRestoreUsername.Text = "" Then GoTo ErrorRestoreCase2
         Dim DesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Length
@@ -74,14 +77,14 @@ ErrorMessage:
         Dim Username As String = txtRestoreUsername.Text
         Dim CurrentUser As String = Environment.UserName
 
-        Dim EmoticonsFolder As String = LeftPart & "Documents and Settings\" & CurrentUser & _
-                                       "\Local Settings\Application Data\Microsoft\Messenger\" & _
+        Dim EmoticonsFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & _
+                                       "\Microsoft\Messenger\" & _
                                        Username & "\ObjectStore\"
         ' The chosen folder's contents are copied straight into ObjectStore, so pick the "<user> -
         ' backup" folder itself.
         Dim SavePath As String = txtRestorePath.Text & "\"
         MsgBox("The Restore proccess will take some seconds, press OK and wait until finishes", MsgBoxStyle.Information, "Backing up...")
-        ' There is no error handler here, so a missing folder raises instead of showing a message.
+        ' A missing folder jumps to ErrorRestore.
         My.Computer.FileSystem.CopyDirectory(SavePath, EmoticonsFolder, True)
         MsgBox("Your Personal Data has been Restored Successfully", MsgBoxStyle.Information, "Success")
         Exit Sub
@@ -96,6 +99,10 @@ ErrorRestoreCase1:
 ErrorRestoreCase2:
         MsgBox("Type your Windows Live Messenger ID (Username)", MsgBoxStyle.Exclamation, "Error")
         txtRestoreUsername.Focus()
+        Exit Sub
+
+ErrorRestore:
+        MsgBox("No Data to Restore, check that you locate the Restore Folder correctly", MsgBoxStyle.Exclamation, "Error")
     End Sub
 
     Private Sub llblBlog_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblBlog.LinkClicked
@@ -111,7 +118,7 @@ ErrorRestoreCase2:
         txtBackupUsername.SelectAll()
         Dim DeleteFolder As String = txtSavePath.Text & "\"
         DeleteFolder = DeleteFolder & txtBackupUsername.Text & " - backup"
-        My.Computer.FileSystem.DeleteDirectory(DeleteFolder, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        If BackupFolderCreated And My.Computer.FileSystem.DirectoryExists(DeleteFolder) Then My.Computer.FileSystem.DeleteDirectory(DeleteFolder, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
         Exit Sub
     End Sub
 

@@ -1,31 +1,29 @@
 Imports System.IO
 Imports System.Reflection
 
-' Drives frmMain's jobs on a stand-in drive, /q/: Mono takes the Desktop from XDG_DESKTOP_DIR, and
-' the program takes the first three characters of the Desktop path as the drive root.
+' Drives frmMain's jobs on stand-in folders: Mono takes the local application data folder, where
+' the program looks for the data, from XDG_DATA_HOME.
 Public Class MainWindowJobTests
     Implements IDisposable
 
-    Private Const Drive As String = "/q/"
     Private Const ID As String = "bob@example.com"
-    Private ReadOnly ObjectStore As String = Drive & "Documents and Settings/" & Environment.UserName & _
-                                             "/Local Settings/Application Data/Microsoft/Messenger/" & ID & "/ObjectStore"
+    Private ReadOnly Data As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly ObjectStore As String = Data & "/Microsoft/Messenger/" & ID & "/ObjectStore"
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly main As New frmMain
 
     Public Sub New()
-        Dim desktop As String = Drive & "Documents and Settings/" & Environment.UserName & "/Desktop"
-        Directory.CreateDirectory(desktop)
+        Directory.CreateDirectory(Data)
         Directory.CreateDirectory(Folder)
-        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", desktop)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Data)
         main.Show()
         main.Browse.SelectedPath = Folder
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         main.Dispose()
-        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Nothing)
-        Directory.Delete(Drive, True)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Nothing)
+        Directory.Delete(Data, True)
         Directory.Delete(Folder, True)
     End Sub
 
@@ -80,6 +78,15 @@ Public Class MainWindowJobTests
         main.txtBackupUsername.Text = ID
         Assert.Equal("No Data to Copy, check that you type your username correctly", Click(main.cmdBackup).Last())
         Assert.False(Directory.Exists(Path.Combine(Folder, ID & " - backup")))
+
+        ' A failed copy keeps an earlier backup of the same name.
+        MakeFiles(Path.Combine(Folder, ID & " - backup"))
+        Assert.Equal("No Data to Copy, check that you type your username correctly", Click(main.cmdBackup).Last())
+        AssertFiles(Path.Combine(Folder, ID & " - backup"))
+
+        ' A save path where no folder can be made gives the message too.
+        main.txtSavePath.Text = Path.Combine(Folder, ID & " - backup", "a.png")
+        Assert.Equal("No Data to Copy, check that you type your username correctly", Click(main.cmdBackup).Last())
     End Sub
 
     <Fact>
@@ -96,6 +103,10 @@ Public Class MainWindowJobTests
         Assert.Equal({"Locate the Restore Folder", "Browse For Folder"}, Click(main.cmdRestore))
         Assert.Equal(Folder, main.txtRestorePath.Text)
         Assert.Equal({"Type your Windows Live Messenger ID (Username)"}, Click(main.cmdRestore))
+
+        main.txtRestorePath.Text = Path.Combine(Folder, "gone")
+        main.txtRestoreUsername.Text = ID
+        Assert.Equal("No Data to Restore, check that you locate the Restore Folder correctly", Click(main.cmdRestore).Last())
     End Sub
 
     <Fact>
