@@ -24,7 +24,7 @@ Public Class frmMain
     End Sub
 
     Private Sub cmdBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBackup.Click
-        ' Any runtime error below jumps to ErrorMessage, so ErrDbg deletes the backup folder this
+        ' Any runtime error below jumps to ErrorMessage, so HandleBackupError deletes the backup folder this
         ' run created.
         On Error GoTo ErrorMessage
         Dim PartDesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Replace(My.Computer.Name, "")
@@ -44,7 +44,7 @@ Public Class frmMain
         Dim SavePath As String = txtSavePath.Text & "\" & Username & " - backup"
 
         MsgBox("The backup proccess will take some seconds, press OK and wait until finishes", MsgBoxStyle.Information, "Backing up...")
-        ' The folder is created before copying so ErrDbg has a folder to delete if the copy fails.
+        ' The folder is created before copying so HandleBackupError has a folder to delete if the copy fails.
         BackupFolderCreated = Not My.Computer.FileSystem.DirectoryExists(SavePath)
         My.Computer.FileSystem.CreateDirectory(SavePath)
         ' True overwrites files already in an earlier backup of the same name.
@@ -65,7 +65,7 @@ ErrorUsername:
         If txtBackupUsername.Text = "" Then Exit Sub
 
 ErrorMessage:
-        ErrDbg()
+        HandleBackupError()
     End Sub
 
     Private Sub cmdRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestore.Click
@@ -112,7 +112,7 @@ ErrorRestore:
     ''' <summary>
     ''' Rebuilds the backup path from the text boxes, so it must match SavePath in cmdBackup_Click.
     ''' </summary>
-    Public Sub ErrDbg()
+    Public Sub HandleBackupError()
         MsgBox("No Data to Copy, check that you type your username correctly", MsgBoxStyle.Exclamation, "Error")
         txtBackupUsername.Select()
         txtBackupUsername.SelectAll()
