@@ -70,8 +70,8 @@ ErrorMessage:
 
     Private Sub cmdRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestore.Click
         On Error GoTo ErrorRestore
-        If txtRestorePath.Text = "" Then GoTo ErrorRestoreCase1
-        If txtRestoreUsername.Text = "" Then GoTo ErrorRestoreCase2
+        If txtRestorePath.Text = "" Then GoTo ErrorRestoreFolder
+        If txtRestoreUsername.Text = "" Then GoTo ErrorRestoreUsername
         Dim DesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Length
         Dim LeftPart As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Remove(3, DesktopFolder - 3)
         Dim Username As String = txtRestoreUsername.Text
@@ -89,14 +89,14 @@ ErrorMessage:
         MsgBox("Your Personal Data has been Restored Successfully", MsgBoxStyle.Information, "Success")
         Exit Sub
 
-ErrorRestoreCase1:
+ErrorRestoreFolder:
         MsgBox("Locate the Restore Folder", MsgBoxStyle.Exclamation, "Error")
         Browse.ShowDialog()
         txtRestorePath.Text = Browse.SelectedPath
         txtRestoreUsername.Focus()
         Exit Sub
 
-ErrorRestoreCase2:
+ErrorRestoreUsername:
         MsgBox("Type your Windows Live Messenger ID (Username)", MsgBoxStyle.Exclamation, "Error")
         txtRestoreUsername.Focus()
         Exit Sub
