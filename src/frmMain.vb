@@ -27,16 +27,9 @@ Public Class frmMain
         ' Any runtime error below jumps to ErrorMessage, so HandleBackupError deletes the backup folder this
         ' run created.
         On Error GoTo ErrorMessage
-        Dim PartDesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Replace(My.Computer.Name, "")
         If txtSavePath.Text = "" Then GoTo ErrorMessageDF
         If txtBackupUsername.Text = "" Then GoTo ErrorUsername
-        ' Holds the desktop path length as a string, converted back to a number on the next line.
-        Dim DesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Length
-        ' Keeps only the first three characters of the desktop path, the drive root, e.g.
-        ' "C:\Documents and Settings\bob\Desktop" gives "C:\".
-        Dim LeftPart As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Remove(3, DesktopFolder - 3)
         Dim Username As String = txtBackupUsername.Text
-        Dim CurrentUser As String = Environment.UserName
 
         Dim EmoticonsFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & _
                                         "\Microsoft\Messenger\" & _
@@ -72,10 +65,7 @@ ErrorMessage:
         On Error GoTo ErrorRestore
         If txtRestorePath.Text = "" Then GoTo ErrorRestoreFolder
         If txtRestoreUsername.Text = "" Then GoTo ErrorRestoreUsername
-        Dim DesktopFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Length
-        Dim LeftPart As String = My.Computer.FileSystem.SpecialDirectories.Desktop.Remove(3, DesktopFolder - 3)
         Dim Username As String = txtRestoreUsername.Text
-        Dim CurrentUser As String = Environment.UserName
 
         Dim EmoticonsFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & _
                                        "\Microsoft\Messenger\" & _
